@@ -147,7 +147,7 @@ Public Class FrmMain
                     Me.lblSJCCharter.Visible = False
                 End If
                 If Me.WebBrowser_chatzoho.Visible = True Then
-                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 5
+                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 10
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng Bảo Tín Minh Châu 
@@ -158,7 +158,7 @@ Public Class FrmMain
                     Me.lblSJCCharter.Visible = False
                 End If
                 If Me.WebBrowser_chatzoho.Visible = True Then
-                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 5
+                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 10
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng Kim Linh
@@ -169,7 +169,7 @@ Public Class FrmMain
                     Me.lblSJCCharter.Visible = False
                 End If
                 If Me.WebBrowser_chatzoho.Visible = True Then
-                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 5
+                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 10
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng Phú Quí
@@ -180,7 +180,7 @@ Public Class FrmMain
                     Me.lblSJCCharter.Visible = False
                 End If
                 If Me.WebBrowser_chatzoho.Visible = True Then
-                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 5
+                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 10
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng PNJ
@@ -191,7 +191,7 @@ Public Class FrmMain
                     Me.lblSJCCharter.Visible = False
                 End If
                 If Me.WebBrowser_chatzoho.Visible = True Then
-                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 5
+                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 10
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng Sacombank
@@ -202,7 +202,7 @@ Public Class FrmMain
                     Me.lblSJCCharter.Visible = False
                 End If
                 If Me.WebBrowser_chatzoho.Visible = True Then
-                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 5
+                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 10
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng Doji
@@ -213,7 +213,7 @@ Public Class FrmMain
                     Me.lblSJCCharter.Visible = False
                 End If
                 If Me.WebBrowser_chatzoho.Visible = True Then
-                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 5
+                    Me.WebBrowser_GoldPrice.Width = Me.WebBrowser_GoldPrice.Width + Me.WebBrowser_chatzoho.Width + 10
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng thế giới
