@@ -3,7 +3,9 @@ Public Class FrmMainTests
 
     Private ReadOnly frm As New FrmMain()
 
+    ''' <summary>The tests tick the timer themselves, so it is kept from ticking on its own.</summary>
     Public Sub New()
+        frm.Timer1.Interval = Integer.MaxValue
         frm.Show()
         Settle()
     End Sub

@@ -3,8 +3,12 @@ Public Class FrmThuonghieuTests
 
     Private ReadOnly frm As New FrmThuonghieu()
 
-    ''' <summary>The collapse images are blank, so images 2 and 3 are told apart by a colour.</summary>
+    ''' <summary>
+    ''' The collapse images are blank, so images 2 and 3 are told apart by a colour. The tests tick the
+    ''' timer themselves, so it is kept from ticking on its own.
+    ''' </summary>
     Public Sub New()
+        frm.Timer1.Interval = Integer.MaxValue
         frm.ImageList1.Images.Item(2) = Filled(Color.Red)
         frm.ImageList1.Images.Item(3) = Filled(Color.Blue)
         frm.Show()
