@@ -20,29 +20,31 @@ Public Class FrmGiavangOnline
         Dim i As Int64 = 0
         Dim j As Int64 = 0
 
-        ' Stops after 5000 reads, so if the marker never appears the box stays empty.
-        While i < 5000
-            Data = Reader.ReadLine
-            If Data IsNot Nothing Then
-                ' Counting starts on the marker line, and the price is cut from the eighth line
-                ' after it.
-                If j = 0 And Data.Contains("Vàng SJC") Then
-                    j = j + 1
-                End If
-                If j > 0 Then
-                    If j = 9 Then
-                        ' Substring throws unless that line has at least 45 characters.
-                        TextBox1.Text = Data.Substring(36, 9)
-                        Exit While
+        Try
+            ' Stops after 5000 reads, so if the marker never appears the box stays empty.
+            While i < 5000
+                Data = Reader.ReadLine
+                If Data IsNot Nothing Then
+                    ' Counting starts on the marker line, and the price is cut from the eighth line
+                    ' after it.
+                    If j = 0 And Data.Contains("Vàng SJC") Then
+                        j = j + 1
                     End If
-                    j = j + 1
+                    If j > 0 Then
+                        If j = 9 Then
+                            ' Substring throws unless that line has at least 45 characters.
+                            TextBox1.Text = Data.Substring(36, 9)
+                            Exit While
+                        End If
+                        j = j + 1
+                    End If
                 End If
-            End If
-            i = i + 1
-        End While
-
-        Reader.Close()
-        Response.Close()
+                i = i + 1
+            End While
+        Finally
+            Reader.Close()
+            Response.Close()
+        End Try
 
     End Sub
 End Class

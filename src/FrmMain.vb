@@ -32,11 +32,13 @@ Public Class FrmMain
     Private Sub TbrWebsitehivi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbrWebsitehivi.Click
         Dim aFrm As New FrmLanveVel("1")
         aFrm.ShowDialog()
+        aFrm.Dispose()
     End Sub
 
     Private Sub CmdDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdDownload.Click
         Dim aFrm As New FrmLanveVel("2")
         aFrm.ShowDialog()
+        aFrm.Dispose()
     End Sub
 
     ''' <summary>

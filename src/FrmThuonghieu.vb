@@ -56,6 +56,7 @@ Public Class FrmThuonghieu
                 Case 10
                     Dim frm As New FrmLanveVel("3")
                     frm.ShowDialog()
+                    frm.Dispose()
             End Select
         Catch
 
@@ -87,11 +88,13 @@ Public Class FrmThuonghieu
     Private Sub TbrWebsitehivi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbrWebsitehivi.Click
         Dim frm As New FrmLanveVel("1")
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub CmdDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdDownload.Click
         Dim frm As New FrmLanveVel("2")
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub CmdHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdHide.Click

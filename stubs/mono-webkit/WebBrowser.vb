@@ -70,7 +70,7 @@ Friend Class Engine
             Case "Load"
                 ctlHost = Control.FromHandle(CType(aArgs(0), IntPtr))
                 ' Mono can't call through this proxy on the finalizer thread, where a control that was
-                ' never disposed (a dialog closed after ShowDialog) would call Shutdown.
+                ' never disposed would call Shutdown.
                 GC.SuppressFinalize(ctlHost)
                 oResult = True
             Case "get_Initialized"
