@@ -15,7 +15,7 @@ Public Class FrmMain
         Me.Dispose()
     End Sub
 
-    Private Sub FrmGuide_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Going from no selection to index 0 raises SelectedIndexChanged, which already shows the
         ' loading picture and navigates the price browser to the first page.
         Me.ComboBox1.SelectedIndex = 0

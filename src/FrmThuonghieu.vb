@@ -6,7 +6,7 @@ Public Class FrmThuonghieu
         Me.Dispose()
     End Sub
 
-    Private Sub FrmGuide_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmThuonghieu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         WebBrowser1.Navigate("http://tragiavang.com/")
         bCheck = True
         Timer1.Enabled = True
