@@ -5,15 +5,15 @@ Public Class FrmGiavangOnline
     Private Sub FrmGiavangOnline_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         Dim sUrl As String = "http://btmc.com.vn"
-        Dim Doc As WebRequest
+        Dim Request As WebRequest
         Dim Response As WebResponse
         Dim Stream As Stream
         Dim Encode As Encoding
         Dim Reader As StreamReader
         Dim Data As String
 
-        Doc = WebRequest.Create(sUrl)
-        Response = Doc.GetResponse
+        Request = WebRequest.Create(sUrl)
+        Response = Request.GetResponse
         Stream = Response.GetResponseStream
         Encode = System.Text.Encoding.GetEncoding("utf-8")
         Reader = New StreamReader(Stream, Encode)

@@ -19,16 +19,16 @@ Public Class FrmThuonghieu
     ''' which page each one opens.
     ''' </summary>
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        Dim nIdex As Integer = 0
+        Dim nIndex As Integer = 0
 
         Try
             ' With no selected node this throws, and the fallback index 0 reloads the first page.
-            nIdex = TreeView1.SelectedNode.Index
+            nIndex = TreeView1.SelectedNode.Index
         Catch
-            nIdex = 0
+            nIndex = 0
         End Try
         Try
-            Select Case nIdex
+            Select Case nIndex
                 Case 0
                     WebBrowser1.Navigate("http://tragiavang.com/")
                     ' Re-arms the loading notice. If a previous run finished, the count restarts
