@@ -21,8 +21,8 @@ Public Class FrmMain
         Me.ComboBox1.SelectedIndex = 0
         Me.WebBrowser_Charter.Navigate("http://www.sjc.com.vn/chart/mini.php")
         ' The local pages must sit in a web folder next to the executable.
-        Me.WebBrowser_GoldPrice.Navigate(Application.StartupPath.ToString() & "/web/LanveVelPrice01.htm")
-        Me.WebBrowser_chatzoho.Navigate(Application.StartupPath.ToString() & "/web/LanveVelPrice_chatzoho.html")
+        Me.WebBrowser_GoldPrice.Navigate(Application.StartupPath & "/web/LanveVelPrice01.htm")
+        Me.WebBrowser_chatzoho.Navigate(Application.StartupPath & "/web/LanveVelPrice_chatzoho.html")
         bCheck = True
         ' Makes sure the blink starts from Load with nCheck at 0 and bCheck set.
         Timer1.Enabled = True
@@ -120,7 +120,7 @@ Public Class FrmMain
                     Me.WebBrowser_chatzoho.Visible = True
                 End If
                 'Vàng tổng hợp 1
-                Me.WebBrowser_GoldPrice.Navigate(Application.StartupPath.ToString() & "/web/LanveVelPrice01.htm")
+                Me.WebBrowser_GoldPrice.Navigate(Application.StartupPath & "/web/LanveVelPrice01.htm")
             Case 1
                 If Me.WebBrowser_Charter.Visible = True Then
                     Me.WebBrowser_Charter.Visible = False
@@ -131,7 +131,7 @@ Public Class FrmMain
                     Me.WebBrowser_chatzoho.Visible = False
                 End If
                 'Vàng tổng hợp 2
-                Me.WebBrowser_GoldPrice.Navigate(Application.StartupPath.ToString() & "/web/LanveVelPrice03.htm")
+                Me.WebBrowser_GoldPrice.Navigate(Application.StartupPath & "/web/LanveVelPrice03.htm")
             Case 2
                 If Me.WebBrowser_Charter.Visible = True Then
                     Me.WebBrowser_Charter.Visible = False

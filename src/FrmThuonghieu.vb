@@ -36,9 +36,9 @@ Public Class FrmThuonghieu
                     bCheck = True
                     Timer1.Enabled = True
                 Case 1
-                    WebBrowser1.Navigate(Application.StartupPath.ToString & "/web/LanveVelPrice01.htm")
+                    WebBrowser1.Navigate(Application.StartupPath & "/web/LanveVelPrice01.htm")
                 Case 2
-                    WebBrowser1.Navigate(Application.StartupPath.ToString & "/web/LanveVelPrice02.htm")
+                    WebBrowser1.Navigate(Application.StartupPath & "/web/LanveVelPrice02.htm")
                 Case 3
                     WebBrowser1.Navigate("http://vendor.example/index.php?option=com_wrapper&view=wrapper&Itemid=126")
                 Case 4
